@@ -47,7 +47,7 @@ Public Class Form1
 
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
         ' The answer goes in as typed; PrintTextForm deals with one that is not a number.
-        PrintTextForm.Label1.Text = InputBox("How many copies would you like to print?", "Print", "1")
+        PrintTextForm.Label1.Text = InputBox("How many copies would you like to print?", "Print")
         PrintTextForm.WebBrowser1.DocumentText = TextBox1.Text
         PrintTextForm.Show()
     End Sub
