@@ -27,8 +27,8 @@ Public Class MediaPlayerForm
     Private Sub AxWindowsMediaPlayer1_StatusChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.StatusChange
         Try
             Me.Text = "Media Player " & AxWindowsMediaPlayer1.status
-            ' Exact text comparison; any other status wording never advances the playlist.
-            If AxWindowsMediaPlayer1.status = "Beendet" Then
+            ' The play state, not the status text, which is in the user's language.
+            If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsMediaEnded Then
                 Call nachsteslied()
             End If
         Catch ex As Exception

@@ -59,9 +59,10 @@ Public Class SavedTextsForm
                         Else
                             My.Computer.FileSystem.MoveFile(Form1.Label2.Text & "BlackOutText\temp\temp" & c & ".temp", Form1.Label2.Text & "BlackOutText\prg\files\bin\" & c & ".temp")
                         End If
+                        ' The backups above move down into the gap, so this number is read again.
+                        CloseGap(c)
+                        c = c - 1
                     End If
-                    ' A moved backup leaves a gap in the numbering, so later scans stop before any
-                    ' backups above it.
                     c = c + 1
                 Loop
                 Me.Close()
@@ -95,6 +96,9 @@ Public Class SavedTextsForm
                         Else
                             My.Computer.FileSystem.MoveFile(Form1.Label2.Text & "BlackOutText\temp\temp" & c & ".temp", Form1.Label2.Text & "BlackOutText\prg\files\bin\" & c & ".temp")
                         End If
+                        ' The backups above move down into the gap, so this number is read again.
+                        CloseGap(c)
+                        c = c - 1
                     End If
                     c = c + 1
                 Loop
@@ -129,6 +133,17 @@ Public Class SavedTextsForm
         Catch ex As Exception
             MsgBox("Consult your dealer! " & ex.Message, MsgBoxStyle.Critical)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Moves each backup above the one that went to the bin down by one number, so that the run
+    ''' from temp1 stays unbroken.
+    ''' </summary>
+    Private Sub CloseGap(ByVal c)
+        Do While My.Computer.FileSystem.FileExists(Form1.Label2.Text & "BlackOutText\temp\temp" & c + 1 & ".temp")
+            My.Computer.FileSystem.MoveFile(Form1.Label2.Text & "BlackOutText\temp\temp" & c + 1 & ".temp", Form1.Label2.Text & "BlackOutText\temp\temp" & c & ".temp")
+            c = c + 1
+        Loop
     End Sub
 
     Private Sub SavedTextsForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

@@ -1,8 +1,8 @@
-' Stand-in for the Windows Media Player ActiveX control (AxWMPLib.AxWindowsMediaPlayer), which
-' can't be had outside Windows. It plays no sound: setting URL starts the track, which "plays" for
-' a fixed time counted by a timer of its own and then ends, with the status texts and the
-' StatusChange event of the real control, so that the form's own code moves on. It paints the URL
-' and the status.
+' Stand-in for the Windows Media Player ActiveX control (AxWMPLib.AxWindowsMediaPlayer) and its
+' play states (WMPLib.WMPPlayState), which can't be had outside Windows. It plays no sound: setting
+' URL starts the track, which "plays" for a fixed time counted by a timer of its own and then ends,
+' with the play states, status texts and StatusChange event of the real control, so that the
+' form's own code moves on. It paints the URL and the status.
 Namespace AxWMPLib
     Public Class AxWindowsMediaPlayer
         Inherits System.Windows.Forms.Control
@@ -11,6 +11,7 @@ Namespace AxWMPLib
         Private WithEvents playTimer As New System.Windows.Forms.Timer With {.Interval = 1000}
         Private urlValue As String = ""
         Private statusValue As String = ""
+        Private playStateValue As WMPLib.WMPPlayState
 
         Public Event StatusChange As EventHandler
 
@@ -24,7 +25,7 @@ Namespace AxWMPLib
                 urlValue = value
                 playTimer.Stop()
                 playTimer.Start()
-                SetStatus("Wiedergabe")
+                SetStatus(WMPLib.WMPPlayState.wmppsPlaying, "Wiedergabe")
             End Set
         End Property
 
@@ -34,7 +35,14 @@ Namespace AxWMPLib
             End Get
         End Property
 
-        Private Sub SetStatus(ByVal text As String)
+        Public ReadOnly Property playState As WMPLib.WMPPlayState
+            Get
+                Return playStateValue
+            End Get
+        End Property
+
+        Private Sub SetStatus(ByVal state As WMPLib.WMPPlayState, ByVal text As String)
+            playStateValue = state
             statusValue = text
             Invalidate()
             RaiseEvent StatusChange(Me, EventArgs.Empty)
@@ -42,7 +50,7 @@ Namespace AxWMPLib
 
         Private Sub playTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles playTimer.Tick
             playTimer.Stop()
-            SetStatus("Beendet")
+            SetStatus(WMPLib.WMPPlayState.wmppsMediaEnded, "Beendet")
         End Sub
 
         Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
@@ -61,4 +69,11 @@ Namespace AxWMPLib
         Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
         End Sub
     End Class
+End Namespace
+
+Namespace WMPLib
+    Public Enum WMPPlayState
+        wmppsPlaying = 3
+        wmppsMediaEnded = 8
+    End Enum
 End Namespace

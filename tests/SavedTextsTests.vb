@@ -110,8 +110,19 @@ Public Class SavedTextsTests
 
         Assert.True(window.IsDisposed)
         Assert.Equal("a", File.ReadAllText(Bin(1)))
-        Assert.Equal("b", File.ReadAllText(Backup(2)))
+        Assert.Equal("b", File.ReadAllText(Backup(1)))
         Assert.Equal("mine", Main.TextBox1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub BackupsAboveADelatedOneStayReachable()
+        Backups("a", "b", "c", "d")
+
+        OpenSavedTexts("a").DelateSavedTextToolStripMenuItem.PerformClick()
+        OpenSavedTexts("c").RescueTextAndDelateFileToolStripMenuItem.PerformClick()
+
+        Assert.Equal({"b", "d"}, OpenSavedTexts().ListBox1.Items.Cast(Of String)())
+        Assert.Empty(Shown)
     End Sub
 
     <Fact>
