@@ -181,9 +181,8 @@ Public Class SavedTextsForm
     Private Sub DelateAllSavedTextesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DelateAllSavedTextesToolStripMenuItem.Click
         Try
             Form1.TextBox1.Text = ""
-            Dim c, cn
+            Dim c
             c = 1
-            cn = ""
             Do While My.Computer.FileSystem.FileExists(Form1.Label2.Text & "BlackOutText\temp\temp" & c & ".temp")
                 If My.Computer.FileSystem.FileExists(Form1.Label2.Text & "BlackOutText\prg\files\bin\" & c & ".temp") Then
                     Dim v
